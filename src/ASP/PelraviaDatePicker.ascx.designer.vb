@@ -12,12 +12,6 @@ Namespace ASP
             Me.AppRelativeVirtualPath = "~/UserControls/PelraviaDatePicker.ascx"
         End Sub
 
-        Protected Overrides ReadOnly Property SupportAutoEvents() As Boolean
-            Get
-                Return False
-            End Get
-        End Property
-
         Protected Overrides Sub FrameworkInitialize()
             MyBase.FrameworkInitialize()
             Me.uxDate = New TextBox() With {.ID = "uxDate", .CssClass = "input", .Width = New Unit(170, UnitType.Pixel)}
