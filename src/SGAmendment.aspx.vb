@@ -145,6 +145,8 @@ Partial Class SG_SGAmendment
                     Me.ViewState.Add("SGDataTable", dsSG)
                     Me.uxSGApplicationGrid.DataBind()
                 Else
+                    Me.uxSGApplicationGrid.DataSource = dsSG
+                    Me.uxSGApplicationGrid.DataBind()
                     MessageBox.Show("Record does not exists.")
                 End If
             End If

@@ -113,6 +113,20 @@ Public Class SGAmendmentPageTests
 
         Assert.Equal({"Record does not exists."}, page.Alerts())
         Assert.DoesNotContain("selectid=", page.Html)
+
+        ' The search lists no rows of the one before it: account 100's results, then Back, while the
+        ' session moves to account 300 (in another tab), then Search again.
+        page = New Browser()
+        SaveAmendment(page, 1, Unique("Other account"))
+        page.Post("uxBack", "Back")
+        Dim form As String = page.Html
+        page.Open("/SignIn.axd?userid=7&accountid=300&orgelementid=1")
+        page.Html = form
+
+        page.Post("uxSearch", "Search")
+
+        Assert.Equal({"Record does not exists."}, page.Alerts())
+        Assert.DoesNotContain("selectid=", page.Html)
     End Sub
 
     <Fact>
