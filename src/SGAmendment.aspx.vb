@@ -310,7 +310,7 @@ Partial Class SG_SGAmendment
 
         Dim SGDetails As New Dictionary(Of String, Object)
         Dim iSGAmendmentId As Integer = Nothing
-        Dim iGoodsQty As Integer = Nothing
+        Dim iSGApplicationId As Integer = Nothing
         Try
 
             If (Request.QueryString("selectid") IsNot Nothing) Then
@@ -325,11 +325,11 @@ Partial Class SG_SGAmendment
                 ' The second argument is whatever the System ID box holds. It is 0 when the box is
                 ' empty.
                 If (Not String.IsNullOrEmpty(uxSystemID.Text)) Then
-                    iGoodsQty = Convert.ToInt32(uxSystemID.Text)
+                    iSGApplicationId = Convert.ToInt32(uxSystemID.Text)
                 End If
 
                 Dim objRequestClient As New RequestClient()
-                objRequestClient.DeleteSGAmendment(iSGAmendmentId, iGoodsQty, SessionHelper.SelectedAccountOrgElementId)
+                objRequestClient.DeleteSGAmendment(iSGAmendmentId, iSGApplicationId, SessionHelper.SelectedAccountOrgElementId)
 
             End If
             Pelravia.UserControls.MessageBox.Show("Record deleted successfully.")
