@@ -8,7 +8,6 @@ Imports MelleLio.WsHelpDesk.Proxy
 Imports System.Data
 Imports System.Drawing
 Imports Pelravia.UserControls
-Imports System.Collections.Generic
 
 Partial Class SG_SGAmendment
     Inherits System.Web.UI.Page
@@ -126,7 +125,6 @@ Partial Class SG_SGAmendment
         Me.uxSGApplicationMV.SetActiveView(Me.uxSearchView)
         DisableMenuRadio()
         Dim dsSG As DataSet
-        Dim options As New AdDataAccessOptions()
         Try
 
             Dim objRequestClient As New RequestClient()
@@ -156,7 +154,6 @@ Partial Class SG_SGAmendment
     End Sub
     Private Sub LoadSGAmendmentDetails()
         Dim dsData As DataSet
-        Dim SGDetails As New Dictionary(Of String, Object)
         Try
 
             If (Request.QueryString("selectid") IsNot Nothing) Then
@@ -308,7 +305,6 @@ Partial Class SG_SGAmendment
     End Sub
     Protected Sub uxDelete_Click(sender As Object, e As EventArgs) Handles uxDelete.Click
 
-        Dim SGDetails As New Dictionary(Of String, Object)
         Dim iSGAmendmentId As Integer = Nothing
         Dim iSGApplicationId As Integer = Nothing
         Try
@@ -405,7 +401,6 @@ Partial Class SG_SGAmendment
     End Sub
     Private Sub LoadByGrid()
         Dim dsData As DataSet
-        Dim SGDetails As New Dictionary(Of String, Object)
         Try
 
             ' This reads only the query string, while the caller's check uses Request(), which

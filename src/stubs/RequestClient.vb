@@ -3,9 +3,6 @@
 ' SGApplications.xml beside this file, and the amendments live as long as the site's process.
 Namespace MelleLio.WsHelpDesk.Proxy
 
-    Public Class AdDataAccessOptions
-    End Class
-
     Public Class RequestClient
         Private Shared ReadOnly Store As DataSet = LoadStore()
 
